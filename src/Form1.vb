@@ -94,6 +94,7 @@ Public Class Form1
     End Sub
 
     Private Sub lvZipfile_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lvZipfile.ColumnClick
+        lvZipfile.Sorting = SortOrder.Ascending
         lvZipfile.Sort()
     End Sub
 
