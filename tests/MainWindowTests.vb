@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.IO.Compression
 Imports System.Windows.Forms
 Imports Xunit
 Imports Zip_Max_By_VelbeNex
@@ -10,6 +11,7 @@ Public Class MainWindowTests
     Implements IDisposable
 
     Private ReadOnly folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+    Private ReadOnly forms As Zip_Max_By_VelbeNex.My.MyProject.MyForms = Zip_Max_By_VelbeNex.My.MyProject.Forms
 
     Public Sub New()
         Directory.CreateDirectory(folder)
@@ -100,5 +102,50 @@ Public Class MainWindowTests
             GetType(ListView).GetMethod("OnColumnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(list, {New ColumnClickEventArgs(0)})
             Assert.Equal({"a", "b", "c"}, list.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub CompressWritesTheListedFilesIntoOneZip()
+        Dim first As String = Path.Combine(folder, "one.txt")
+        Dim second As String = Path.Combine(folder, "two.bin")
+        File.WriteAllText(first, "first file")
+        File.WriteAllBytes(second, {0, 1, 2, 255})
+        Dim zip As String = Path.Combine(folder, "out.zip")
+        File.WriteAllText(zip, "an older file at that path")
+        Try
+            forms.Form1.lvZipfile.Items.Add(first)
+            forms.Form1.lvZipfile.Items.Add(second)
+            forms.Form1.ZipperToolStripMenuItem.PerformClick()
+            Dim window As compression = forms.compression
+            Assert.True(window.Visible)
+            window.txtZipFile.Text = zip
+            window.btnCompress.PerformClick()
+
+            Assert.False(window.Visible)
+            Using archive As ZipArchive = ZipFile.OpenRead(zip)
+                Assert.Equal({"one.txt", "two.bin"}, archive.Entries.Select(Function(e) e.FullName))
+                Using reader As New StreamReader(archive.GetEntry("one.txt").Open())
+                    Assert.Equal("first file", reader.ReadToEnd())
+                End Using
+                Using stream As New MemoryStream()
+                    archive.GetEntry("two.bin").Open().CopyTo(stream)
+                    Assert.Equal(New Byte() {0, 1, 2, 255}, stream.ToArray())
+                End Using
+            End Using
+        Finally
+            forms.Form1.lvZipfile.Items.Clear()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AboutShowsTheNameAndOpensAgainAfterOK()
+        For Each time As Integer In {1, 2}
+            forms.Form1.AppropsDeToolStripMenuItem1.PerformClick()
+            Dim window As About = forms.About
+            Assert.True(window.Visible)
+            Assert.Contains("Zip Max 1.0", window.Controls.Cast(Of Control).Select(Function(c) c.Text))
+            window.btnOK.PerformClick()
+            Assert.True(window.IsDisposed)
+        Next
     End Sub
 End Class

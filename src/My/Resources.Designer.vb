@@ -1,8 +1,6 @@
 Option Strict On
 Option Explicit On
 
-Imports System
-
 Namespace My.Resources
     
     '''<summary>
@@ -16,8 +14,6 @@ Namespace My.Resources
         
         Private resourceMan As Global.System.Resources.ResourceManager
         
-        Private resourceCulture As Global.System.Globalization.CultureInfo
-        
         '''<summary>
         '''  Returns the cached ResourceManager instance used by this class.
         '''</summary>
@@ -25,8 +21,7 @@ Namespace My.Resources
         Friend ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
             Get
                 If Object.ReferenceEquals(resourceMan, Nothing) Then
-                    Dim temp As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager("Zip_Max_By_VelbeNex.Resources", GetType(Resources).Assembly)
-                    resourceMan = temp
+                    resourceMan = New Global.System.Resources.ResourceManager("Zip_Max_By_VelbeNex.Resources", GetType(Resources).Assembly)
                 End If
                 Return resourceMan
             End Get
@@ -34,14 +29,14 @@ Namespace My.Resources
         
         Friend ReadOnly Property _1472938333_document_new() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject("1472938333_document_new", resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject("1472938333_document_new")
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
         
         Friend ReadOnly Property _1472938396_File_Remove() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject("1472938396_File_Remove", resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject("1472938396_File_Remove")
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
