@@ -40,11 +40,13 @@ Public Class Form1
     End Function
 
     Public Function MD5Checksum(ByVal FilePathe As String) As String
-        Dim md5 As New System.Security.Cryptography.MD5CryptoServiceProvider
-        ' The whole file is read into memory before hashing, so very large files need that much
-        ' memory.
-        Dim buffer() As Byte = System.IO.File.ReadAllBytes(FilePathe)
-        Dim checksum() As Byte = md5.ComputeHash(buffer)
+        Dim checksum() As Byte
+        Using md5 As New System.Security.Cryptography.MD5CryptoServiceProvider
+            ' The whole file is read into memory before hashing, so very large files need that much
+            ' memory.
+            Dim buffer() As Byte = System.IO.File.ReadAllBytes(FilePathe)
+            checksum = md5.ComputeHash(buffer)
+        End Using
         Dim result As String
         For Each by As Byte In checksum
             ' "x2" pads each byte to two hex digits, so the result is always 32 characters,
@@ -122,6 +124,8 @@ Public Class Form1
 
 
     Private Sub OuvrireDesFichiersToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OuvrireDesFichiersToolStripMenuItem.Click
+        ' As in the folder handler, one unreadable file does not stop the loop.
+        On Error Resume Next
         Dim fichier As String
 
         Dim lstViewItem As New ListViewItem
@@ -132,8 +136,9 @@ Public Class Form1
             Exit Sub
         End If
 
-        ' Picking files replaces the whole list, while adding a folder appends to it.
+        ' Picking files replaces the whole list and its icons, while adding a folder appends to it.
         lvZipfile.Items.Clear()
+        Img.Images.Clear()
 
         For Each fichier In openFileDialog.FileNames
 
@@ -155,9 +160,8 @@ Public Class Form1
             lstViewItem.SubItems.Add(GetFileSize(fichier))
             lstViewItem.SubItems.Add(Path.GetExtension(fichier).ToUpper)
             lstViewItem.SubItems.Add(MD5Checksum(fichier))
-            ' The row's index doubles as its image index, so each row is expected to find its own
-            ' icon at the same position in Img; rows and icons are added in step.
-            lstViewItem.ImageIndex = lstViewItem.Index
+            ' Each row takes the icon just added to Img, the last one.
+            lstViewItem.ImageIndex = Img.Images.Count - 1
             fileItem = Nothing
         Next
     End Sub
@@ -171,8 +175,6 @@ Public Class Form1
         Dim dir As String
         Dim fbrowser As New FolderBrowserDialog
 
-
-        Img.Images.Clear()
 
         Dim fileItem As ListViewItem
         Dim lstViewItem As New ListViewItem
@@ -195,7 +197,7 @@ Public Class Form1
                 lstViewItem.SubItems.Add(GetFileSize(dir))
                 lstViewItem.SubItems.Add(Path.GetExtension(dir).ToUpper)
                 lstViewItem.SubItems.Add(MD5Checksum(dir))
-                lstViewItem.ImageIndex = lstViewItem.Index
+                lstViewItem.ImageIndex = Img.Images.Count - 1
                 fileItem = Nothing
             Next
         End If
