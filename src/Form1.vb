@@ -10,7 +10,6 @@ Public Class Form1
         If Not File.Exists(TheFile) Then Return ""
         Dim strBytes As String
         Dim ByteSize As ULong = My.Computer.FileSystem.GetFileInfo(TheFile).Length
-        Dim strRes As String = ""
         Try
             ' Units step by 1024, not 1000. For example, 1536 bytes falls in the KB case and shows
             ' as "1.50 KB", and 1073741824 bytes shows as "1.00 GB".
