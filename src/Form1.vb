@@ -142,13 +142,13 @@ Public Class Form1
         For Each fichier In openFileDialog.FileNames
 
             Dim TheIcon As IntPtr
-            Dim XIcon As IntPtr
+            Dim InstanceHandle As IntPtr
             ' The module handle of this executable is passed as the instance handle for the shell
             ' icon lookup.
-            XIcon = System.Runtime.InteropServices.Marshal.GetHINSTANCE(System.Reflection.Assembly.GetExecutingAssembly.GetModules()(0))
-            Dim YIcon As Integer = 0
-            ' YIcon is passed by reference as the icon index and starts at 0.
-            TheIcon = ExtractAssociatedIcon(XIcon, fichier, YIcon)
+            InstanceHandle = System.Runtime.InteropServices.Marshal.GetHINSTANCE(System.Reflection.Assembly.GetExecutingAssembly.GetModules()(0))
+            Dim IconIndex As Integer = 0
+            ' IconIndex is passed by reference and starts at 0.
+            TheIcon = ExtractAssociatedIcon(InstanceHandle, fichier, IconIndex)
             ico = Icon.FromHandle(TheIcon)
 
             icondufile = ico.ToBitmap()
@@ -182,10 +182,10 @@ Public Class Form1
             For Each dir In Directory.GetFiles(fbrowser.SelectedPath)
 
                 Dim TheIcon As IntPtr
-                Dim XIcon As IntPtr
-                XIcon = System.Runtime.InteropServices.Marshal.GetHINSTANCE(System.Reflection.Assembly.GetExecutingAssembly.GetModules()(0))
-                Dim YIcon As Integer = 0
-                TheIcon = ExtractAssociatedIcon(XIcon, dir, YIcon)
+                Dim InstanceHandle As IntPtr
+                InstanceHandle = System.Runtime.InteropServices.Marshal.GetHINSTANCE(System.Reflection.Assembly.GetExecutingAssembly.GetModules()(0))
+                Dim IconIndex As Integer = 0
+                TheIcon = ExtractAssociatedIcon(InstanceHandle, dir, IconIndex)
                 ico = Icon.FromHandle(TheIcon)
                 icondufile = ico.ToBitmap()
                 Img.Images.Add(icondufile)
