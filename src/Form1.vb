@@ -171,7 +171,7 @@ Public Class Form1
         ' An error in any statement is passed over and execution carries on with the next
         ' statement, so one unreadable file does not stop the folder loop.
         On Error Resume Next
-        Dim dir As String
+        Dim fichier As String
         Dim fbrowser As New FolderBrowserDialog
 
 
@@ -179,23 +179,23 @@ Public Class Form1
         Dim lstViewItem As New ListViewItem
         If fbrowser.ShowDialog = Windows.Forms.DialogResult.OK Then
             ' Only files directly in the chosen folder are listed. Subfolders are not searched.
-            For Each dir In Directory.GetFiles(fbrowser.SelectedPath)
+            For Each fichier In Directory.GetFiles(fbrowser.SelectedPath)
 
                 Dim TheIcon As IntPtr
                 Dim InstanceHandle As IntPtr
                 InstanceHandle = System.Runtime.InteropServices.Marshal.GetHINSTANCE(System.Reflection.Assembly.GetExecutingAssembly.GetModules()(0))
                 Dim IconIndex As Integer = 0
-                TheIcon = ExtractAssociatedIcon(InstanceHandle, dir, IconIndex)
+                TheIcon = ExtractAssociatedIcon(InstanceHandle, fichier, IconIndex)
                 ico = Icon.FromHandle(TheIcon)
                 icondufile = ico.ToBitmap()
                 Img.Images.Add(icondufile)
 
-                fileItem = New ListViewItem(dir)
+                fileItem = New ListViewItem(fichier)
 
                 lstViewItem = lvZipfile.Items.Add(fileItem)
-                lstViewItem.SubItems.Add(GetFileSize(dir))
-                lstViewItem.SubItems.Add(Path.GetExtension(dir).ToUpper)
-                lstViewItem.SubItems.Add(MD5Checksum(dir))
+                lstViewItem.SubItems.Add(GetFileSize(fichier))
+                lstViewItem.SubItems.Add(Path.GetExtension(fichier).ToUpper)
+                lstViewItem.SubItems.Add(MD5Checksum(fichier))
                 lstViewItem.ImageIndex = Img.Images.Count - 1
                 fileItem = Nothing
             Next
